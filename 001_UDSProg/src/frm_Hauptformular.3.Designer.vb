@@ -1,0 +1,54 @@
+Partial Public Class frm_Hauptformular
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents nud_Steigungsabgleich As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nud_Offsetabgleich As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nud_Sendezeit As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tp_Direktfenster As System.Windows.Forms.TabPage
+    Friend WithEvents tp_Testfenster As System.Windows.Forms.TabPage
+    Friend WithEvents tp_Messwerte_speichern As System.Windows.Forms.TabPage
+    Friend WithEvents txt_Eingabe As System.Windows.Forms.TextBox
+    Friend WithEvents gb_Direktfenster_Ausgabe As System.Windows.Forms.GroupBox
+    Friend WithEvents gb_Direktfenster_Eingabe As System.Windows.Forms.GroupBox
+    Friend WithEvents ts_Direktfenster_BefehleOhneParameter As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsb_Direktfenster_Konfiguration_ausgeben As System.Windows.Forms.ToolStripButton
+    Friend WithEvents txt_Direktfenster_Ausgabe As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_mm As System.Windows.Forms.Label
+    Friend WithEvents pnl_erweiterte_Sensorkonfiguration As System.Windows.Forms.Panel
+    Friend WithEvents lbl_Testfenster_Ausgabe_Analog_Beschriftung As System.Windows.Forms.Label
+    Friend WithEvents lbl_Testfenster_Ausgabe_Entfernung_Beschriftung As System.Windows.Forms.Label
+    Friend WithEvents lbl_Testfenster_SP1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Testfenster_SP2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Testfenster_Ausgabe_Analog As System.Windows.Forms.Label
+    Friend WithEvents lbl_Testfenster_Ausgabe_Entfernung As System.Windows.Forms.Label
+    Friend WithEvents Analogausgang As UDSProg.uc_Schaltpunkt
+    Friend WithEvents lbl_V_oder_mA As System.Windows.Forms.Label
+    Friend WithEvents tim_Messwerte_speichern As System.Windows.Forms.Timer
+    Friend WithEvents lv_Messwerte_speichern_Liste As UDSProg.mod_Haupt.OptimizedListView
+    Friend WithEvents ch_Nummer As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ch_Zeitstempel As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ch_Entfernung As System.Windows.Forms.ColumnHeader
+    Friend WithEvents grp_Messwerte_speichern_Intervall As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Stunden As System.Windows.Forms.Label
+    Friend WithEvents nud_Messwerte_speichern_Intervall_Sekunden As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nud_Messwerte_speichern_Intervall_Minuten As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nud_Messwerte_speichern_Intervall_Stunden As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btn_Messwerte_speichern_Liste_leeren As System.Windows.Forms.Button
+    Friend WithEvents btn_Messwerte_speichern_Liste_speichern As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Sekunden As System.Windows.Forms.Label
+    Friend WithEvents lbl_Minuten As System.Windows.Forms.Label
+    Friend WithEvents grp_Messwerte_speichern_Liste As System.Windows.Forms.GroupBox
+    Friend WithEvents tim_Autoentfernung As System.Windows.Forms.Timer
+    Friend WithEvents tlp_Testfenster As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tp_Hilfe As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_erweiterte_Sensorkonfiguration_Zahlensystem_der_Entfernungsausgabe As System.Windows.Forms.Label
+    Friend WithEvents cb_erweiterte_Sensorkonfiguration_Zahlensystem_der_Entfernungsausgabe As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_Hauptformular_Schaltpunkte As System.Windows.Forms.Label
+    Friend WithEvents lbl_Entfernung_angeben As System.Windows.Forms.Label
+End Class
