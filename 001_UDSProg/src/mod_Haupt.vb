@@ -827,6 +827,11 @@ Zurück:
         Offlinebetrieb
         Aus
     End Enum
+    Friend Enum Sprachen
+        deutsch
+        englisch
+        französisch
+    End Enum
     Friend Konfigurationsstring As String
     Friend Programmeinstellungen As cls_Programmeinstellungen
     Friend Sensor As cls_Sensor
@@ -1401,7 +1406,7 @@ Zurück:
             If Me.Checked Then
                 Me.BackColor = Color.LightGreen
             Else
-                Me.BackColor = System.Windows.Forms.SystemColors.Control
+                Me.BackColor = System.Drawing.SystemColors.Control
             End If
         End Sub
     End Class
