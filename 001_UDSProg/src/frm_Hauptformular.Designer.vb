@@ -2194,7 +2194,7 @@ Partial Class frm_Hauptformular
         Me.ll_Bedienungsanleitung_anzeigen.TabIndex = 9
         Me.ll_Bedienungsanleitung_anzeigen.TabStop = true
         Me.ll_Bedienungsanleitung_anzeigen.Text = "_Bedienungsanleitung anzeigen_"
-        Me.ll_Bedienungsanleitung_anzeigen.Visible = false
+        Me.ll_Bedienungsanleitung_anzeigen.Visible = true
         '
         'll_EMail_galterex
         '

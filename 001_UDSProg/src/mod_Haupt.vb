@@ -856,7 +856,7 @@ Zurück:
     ''' GetDirectoryName drops the last folder of that path. Sensoren.dat and the AW* file are
     ''' looked up in the remaining folder.
     ''' </summary>
-    Friend Anwendungsdatenverzeichnis As String = Path.GetDirectoryName(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData) & "\"
+    Friend Anwendungsdatenverzeichnis As String = Path.GetDirectoryName(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData) & Path.DirectorySeparatorChar
     Friend TempVz As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\"
     Friend gesamte_Sprachdatei As cls_CSVDatei
     Friend Sprache() As String

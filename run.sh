@@ -1,0 +1,27 @@
+#!/usr/bin/env bash
+# Starts UDSProg as the setup leaves it: builds, installs Zusatzdateien into the data folder through the
+# custom action's example host, starts Xvfb and openbox when there is no display, and runs the program under
+# Mono in a private mount namespace in which every serial port of this machine is a pseudo-terminal.
+# --offline: nothing answers on that pseudo-terminal, so the search finds no sensor.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build 001_UDSProg/src -v q -nologo >/dev/null
+dotnet build 002_CustomAction/Beispiel -v q -nologo >/dev/null
+mkdir -p stubs/obj && gcc -shared -fPIC -o stubs/obj/libptyioctl.so stubs/ptyioctl.c -ldl
+case "${LANG:-C}" in C*|POSIX) export LANG=de_DE.UTF-8 ;; esac
+export MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
+pids=()
+trap 'kill ${pids[@]} 2>/dev/null || :' EXIT
+if [ -z "${DISPLAY:-}" ]; then
+  export DISPLAY=:98
+  Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 & pids+=($!); sleep 1
+  openbox >/dev/null 2>&1 & pids+=($!); sleep 1
+fi
+mono 002_CustomAction/Beispiel/bin/Debug/net48/Installieren.exe 001_UDSProg
+exec 3< <(python3 -c 'import os, pty
+m, s = pty.openpty(); print(os.ttyname(s), flush=True)
+while os.read(m, 4096): pass')
+pids+=($!)
+read -r pty <&3
+unshare -m sh -c 'for d in /dev/ttyS* /dev/ttyUSB* /dev/ttyACM*; do [ -e "$d" ] && mount --bind "$1" "$d"; done
+  LD_PRELOAD="$PWD/stubs/obj/libptyioctl.so" exec mono 001_UDSProg/src/bin/Debug/net48/UDSProg.exe' sh "$pty"
