@@ -9,5 +9,5 @@ if [ -z "${DISPLAY:-}" ]; then
   openbox >/dev/null 2>&1 & o=$!; sleep 1
   trap 'kill $x $o 2>/dev/null || :' EXIT
 fi
-export LANG=de_DE.UTF-8 MONO_IOMAP=all
+export LANG=de_DE.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
 mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/UDSProg.Tests/bin/Debug/net48/UDSProg.Tests.dll

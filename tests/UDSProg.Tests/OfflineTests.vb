@@ -1,0 +1,112 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' Job 1 (the start's user and sensor data), job 18 (the installer's Commit) and job 4 (offline simulation).
+Public Class OfflineTests
+    Friend Shared ReadOnly Zusatzdateien As String = IO.Path.Combine(SpracheTests.Quellordner, "..", "Zusatzdateien") & IO.Path.DirectorySeparatorChar
+
+    ' The start up to the sensor choice, on the shipped data (frm_Hauptformular_Load without the form).
+    Friend Shared Sub StartdatenLaden()
+        gesamte_Sprachdatei = SpracheTests.Sprachdatei()
+        Sprache = gesamte_Sprachdatei.Spalte(0)
+        Programmeinstellungen = New cls_Programmeinstellungen
+        Programmeinstellungen.laden()
+        Anwendungsdatenverzeichnis = Zusatzdateien
+        SensorenlisteBestimmen()
+        AnwenderBestimmen()
+        InformationenAllerAnwenderEinfüllen()
+        SensorennamenEinfüllen()
+        AnwenderkontaktdatenEinfüllen()
+    End Sub
+
+    ' Closes every dialog that opens while a modal call runs, and notes its caption.
+    Private Class Dialogschliesser
+        Friend Titel As New List(Of String)
+        Private WithEvents tim_Schliessen As New Timer With {.Interval = 200, .Enabled = True}
+        Private Sub tim_Schliessen_Tick(sender As Object, e As EventArgs) Handles tim_Schliessen.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If f.Modal Then Titel.Add(f.Text) : f.Close()
+            Next
+        End Sub
+        Friend Sub Beenden()
+            tim_Schliessen.Dispose()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub Start_liest_Anwender_Sensornamen_Kontaktdaten_und_Sensoren()
+        StartdatenLaden()
+        Assert.Equal(17, Programmeinstellungen.Anwenderkennzahl)
+        Assert.Equal(3, Sensoren.Count)
+        Assert.Equal(New String() {"Abstandssensor 6 m", "Niveausensor 2,5 m", "-"}, SensornenamenEingestellterAnwender.ToArray())
+        Assert.Equal(3, SensorennamenFENRENOR.Count)
+        Assert.Equal("Musterkunde AG", Anwendername)
+        Assert.Equal("54321 Beispielstadt", Anwenderort)
+        Assert.Equal("technik@musterkunde.example", Anwenderemail)
+        Programmeinstellungen.Sensorkennzahl = 0
+        Assert.True(Sensor.IstNeuer)
+        Assert.Equal(CShort(6000), Sensor.MaxRange)
+        Assert.Equal("Abstandssensor 6 m", Sensor.BezeichnungAnwenderspezifisch)
+        Programmeinstellungen.Sensorkennzahl = 1
+        Assert.False(Sensor.IstNeuer)
+        Assert.Equal("485", Sensor.Interface_)
+        Assert.Equal(CByte(2), Sensor.Analogausgang_Spannung_oder_Strom)
+    End Sub
+
+    <Fact>
+    Public Sub Commit_kopiert_Zusatzdateien_und_meldet_fehlenden_Ordner()
+        Dim quelle As String = IO.Path.Combine(IO.Path.GetTempPath(), "UDSProgSetup" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(quelle, "Zusatzdateien"))
+        IO.File.WriteAllText(IO.Path.Combine(quelle, "Zusatzdateien", "Probe.txt"), "probe")
+        Dim ziel As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CalroLix GmbH", "UDSProg", "Probe.txt")
+        Dim installer As New CustomAction.MyInstallerClass
+        installer.Context = New System.Configuration.Install.InstallContext()
+        installer.Context.Parameters("source") = quelle & IO.Path.DirectorySeparatorChar
+        Dim schliesser As New Dialogschliesser
+        Try
+            installer.Commit(New Hashtable)
+            Assert.Equal("probe", IO.File.ReadAllText(ziel))
+            Assert.Empty(schliesser.Titel)
+            IO.File.Delete(ziel)
+            installer.Context.Parameters("source") = IO.Path.Combine(quelle, "fehlt") & IO.Path.DirectorySeparatorChar
+            installer.Commit(New Hashtable)
+            Assert.Single(schliesser.Titel)
+            Assert.False(IO.File.Exists(ziel))
+        Finally
+            schliesser.Beenden()
+            IO.Directory.Delete(quelle, True)
+        End Try
+    End Sub
+
+    Private Shared Sub Privat(f As frm_Hauptformular, name As String, ParamArray args() As Object)
+        GetType(frm_Hauptformular).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
+    End Sub
+
+    <Fact>
+    Public Sub Offline_Schieberegler_zeigt_Entfernung_Analogwert_und_Schaltpunkte()
+        StartdatenLaden()
+        ' SensorFestlegen after "no sensor found" and the choice of the older sensor (current output 0-20 mA,
+        ' offset 100, span 2000, switch points 300 and 800 with hysteresis 5, limit switch, NC).
+        Offlinebetrieb = True
+        Programmeinstellungen.Sensorkennzahl = 1
+        Sensorkonfiguration.AusKonfigurationstring(Sensor.Werkseinstellungen)
+        Sensorkonfiguration_vor_Änderungen.AusKonfigurationstring(Sensor.Werkseinstellungen)
+        Dim f As New frm_Hauptformular
+        Privat(f, "WeiterbehandlungNachFestgelegtemSensor")
+        Privat(f, "Offlinebetrieb_umschalten")
+        f.tsb_Sensorausgabe.Checked = True
+        f.tb_Entfernung.Value = 1100
+        Assert.Equal("1100", f.lbl_Ausgabe_Entfernung.Text)
+        Assert.Equal(FormatNumber(10, 2), f.lbl_Ausgabe_Analog.Text)
+        Assert.Equal(Form.DefaultBackColor, f.lbl_Ausgabe_SP1.BackColor)
+        f.tb_Entfernung.Value = 302
+        Assert.Equal(Color.Yellow, f.lbl_Ausgabe_SP1.BackColor)
+        Assert.Equal(Form.DefaultBackColor, f.lbl_Ausgabe_SP2.BackColor)
+        f.tb_Entfernung.Value = 20
+        Assert.Equal("0000", f.lbl_Ausgabe_Entfernung.Text)
+        f.tsb_Sensorausgabe.Checked = False
+        Assert.Equal("", f.lbl_Ausgabe_Entfernung.Text)
+        f.Dispose()
+    End Sub
+End Class
