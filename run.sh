@@ -2,11 +2,13 @@
 # Starts UDSProg as the setup leaves it: builds, installs Zusatzdateien into the data folder through the
 # custom action's example host, starts Xvfb and openbox when there is no display, and runs the program under
 # Mono in a private mount namespace in which every serial port of this machine is a pseudo-terminal.
-# --offline: nothing answers on that pseudo-terminal, so the search finds no sensor.
+# By default the sensor stand-in (stubs/Sensor) answers there with the factory settings of the newer sensor in
+# Sensoren.dat; type a distance in mm and Enter to change what it measures. --offline: nothing answers there.
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build 001_UDSProg/src -v q -nologo >/dev/null
 dotnet build 002_CustomAction/Beispiel -v q -nologo >/dev/null
+dotnet build stubs/Sensor -v q -nologo >/dev/null
 mkdir -p stubs/obj && gcc -shared -fPIC -o stubs/obj/libptyioctl.so stubs/ptyioctl.c -ldl
 case "${LANG:-C}" in C*|POSIX) export LANG=de_DE.UTF-8 ;; esac
 export MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
@@ -18,10 +20,16 @@ if [ -z "${DISPLAY:-}" ]; then
   openbox >/dev/null 2>&1 & pids+=($!); sleep 1
 fi
 mono 002_CustomAction/Beispiel/bin/Debug/net48/Installieren.exe 001_UDSProg
-exec 3< <(python3 -c 'import os, pty
+if [ "${1:-}" = --offline ]; then
+  exec 3< <(python3 -c 'import os, pty
 m, s = pty.openpty(); print(os.ttyname(s), flush=True)
 while os.read(m, 4096): pass')
+else
+  exec 3< <(exec mono stubs/Sensor/bin/Debug/net48/Sensor.exe "$(head -1 001_UDSProg/Zusatzdateien/Sensoren.dat | cut -d, -f5)" \
+    "P42-T4N-AD-1C06000E (V1.0)" 1500)
+fi
 pids+=($!)
 read -r pty <&3
+cat <&3 & pids+=($!)
 unshare -m sh -c 'for d in /dev/ttyS* /dev/ttyUSB* /dev/ttyACM*; do [ -e "$d" ] && mount --bind "$1" "$d"; done
   LD_PRELOAD="$PWD/stubs/obj/libptyioctl.so" exec mono 001_UDSProg/src/bin/Debug/net48/UDSProg.exe' sh "$pty"

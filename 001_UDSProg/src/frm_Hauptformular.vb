@@ -111,10 +111,9 @@ Partial Public Class frm_Hauptformular
     Private WurdeWasEmpfangen As Boolean
 
     ''' <summary>
-    ''' No array is created here, so this holds Nothing until assigned. Reading Length or indexing
-    ''' before then throws a NullReferenceException.
+    ''' Holds the last 500 lines of the direct window when its output is trimmed.
     ''' </summary>
-    Private pufferarray() As String
+    Private pufferarray(499) As String
 
     ''' <summary>
     ''' This is one wait form shared across the main form. Showing it twice or closing it from two
@@ -128,16 +127,12 @@ Partial Public Class frm_Hauptformular
     Private voriger_Messwert As Integer 'Wird verwendet, wenn ausgewählt wurde, dass der Analogausgang lebend sein
     'soll
 
-    Private DarfInSensorGeschriebenWerden As Boolean 'Um besser zu entscheiden, was als Offlinemanipulation
+    Private DarfInSensorGeschriebenWerden As Boolean = True 'Um besser zu entscheiden, was als Offlinemanipulation
     'kategorisiert werden soll und was nicht. Was nicht als Offlinemanipulation kategorisiert werden soll,
     'wird direkt in den Sensor geschrieben.
 
-    Private Befehlsliste As List(Of String)
-    ''' <summary>
-    ''' Like Befehlsliste just above, this list is declared without New and stays Nothing until a
-    ''' List is assigned. Calling Add or Contains before that throws.
-    ''' </summary>
-    Private Befehlsbuchstaben As List(Of Char)
+    Private Befehlsliste As New List(Of String)
+    Private Befehlsbuchstaben As New List(Of Char)
 
 
     Private IstGeradeAmSenden As Boolean
