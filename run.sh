@@ -31,5 +31,5 @@ fi
 pids+=($!)
 read -r pty <&3
 cat <&3 & pids+=($!)
-unshare -m sh -c 'for d in /dev/ttyS* /dev/ttyUSB* /dev/ttyACM*; do [ -e "$d" ] && mount --bind "$1" "$d"; done
+unshare -m sh -c 'set -e; for d in /dev/ttyS* /dev/ttyUSB* /dev/ttyACM*; do if [ -e "$d" ]; then mount --bind "$1" "$d"; fi; done
   LD_PRELOAD="$PWD/stubs/obj/libptyioctl.so" exec mono 001_UDSProg/src/bin/Debug/net48/UDSProg.exe' sh "$pty"

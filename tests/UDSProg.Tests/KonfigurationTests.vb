@@ -56,4 +56,14 @@ Public Class KonfigurationTests
         Assert.Equal(1, k.Hysterese_Maßeinheit)
         Assert.Equal(-1, New cls_Sensorkonfiguration().Hysterese_Maßeinheit)
     End Sub
+
+    ' The hold check takes two complete configuration lines in a row and gives back the first.
+    <Fact>
+    Public Sub Holdpruefung_erkennt_nur_zwei_vollstaendige_Zeilen()
+        Dim zwei As String = Zeile & vbCrLf & Zeile.Replace("$8109", "$8108") & vbCrLf
+        Assert.Equal(Zeile, enthält_Empfangsstringabschnitt_2_Konfigurationsstrings_hintereinander(zwei))
+        Assert.Equal("", enthält_Empfangsstringabschnitt_2_Konfigurationsstrings_hintereinander(zwei.Replace("$07D0" & vbCrLf & "$", "$07D0" & vbLf & "$$")))
+        Assert.Equal("", enthält_Empfangsstringabschnitt_2_Konfigurationsstrings_hintereinander(zwei.Replace("$0A14", "$0a14")))
+        Assert.Equal("", enthält_Empfangsstringabschnitt_2_Konfigurationsstrings_hintereinander("1400" & zwei.Substring(4)))
+    End Sub
 End Class

@@ -20,19 +20,20 @@ Public Class OfflineTests
         AnwenderkontaktdatenEinfüllen()
     End Sub
 
-    ' Closes every dialog that opens while a modal call runs, and notes its caption.
-    Private Class Dialogschliesser
-        Friend Titel As New List(Of String)
-        Private WithEvents tim_Schliessen As New Timer With {.Interval = 200, .Enabled = True}
-        Private Sub tim_Schliessen_Tick(sender As Object, e As EventArgs) Handles tim_Schliessen.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.Modal Then Titel.Add(f.Text) : f.Close()
-            Next
-        End Sub
-        Friend Sub Beenden()
-            tim_Schliessen.Dispose()
-        End Sub
-    End Class
+    ' Runs a call that may open modal dialogs, closes each as it opens, and gives their number.
+    Friend Shared Function Dialoge_schliessen(ByVal Aufruf As Action) As Integer
+        Dim anzahl As Integer
+        Using tim_Schliessen As New Timer With {.Interval = 200}
+            AddHandler tim_Schliessen.Tick, Sub()
+                                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                    If f.Modal Then anzahl += 1 : f.Close()
+                                                Next
+                                            End Sub
+            tim_Schliessen.Start()
+            Aufruf()
+        End Using
+        Return anzahl
+    End Function
 
     <Fact>
     Public Sub Start_liest_Anwender_Sensornamen_Kontaktdaten_und_Sensoren()
@@ -63,24 +64,16 @@ Public Class OfflineTests
         Dim installer As New CustomAction.MyInstallerClass
         installer.Context = New System.Configuration.Install.InstallContext()
         installer.Context.Parameters("source") = quelle & IO.Path.DirectorySeparatorChar
-        Dim schliesser As New Dialogschliesser
         Try
-            installer.Commit(New Hashtable)
+            Assert.Equal(0, Dialoge_schliessen(Sub() installer.Commit(New Hashtable)))
             Assert.Equal("probe", IO.File.ReadAllText(ziel))
-            Assert.Empty(schliesser.Titel)
             IO.File.Delete(ziel)
             installer.Context.Parameters("source") = IO.Path.Combine(quelle, "fehlt") & IO.Path.DirectorySeparatorChar
-            installer.Commit(New Hashtable)
-            Assert.Single(schliesser.Titel)
+            Assert.Equal(1, Dialoge_schliessen(Sub() installer.Commit(New Hashtable)))
             Assert.False(IO.File.Exists(ziel))
         Finally
-            schliesser.Beenden()
             IO.Directory.Delete(quelle, True)
         End Try
-    End Sub
-
-    Private Shared Sub Privat(f As frm_Hauptformular, name As String, ParamArray args() As Object)
-        GetType(frm_Hauptformular).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
     End Sub
 
     <Fact>
@@ -93,8 +86,8 @@ Public Class OfflineTests
         Sensorkonfiguration.AusKonfigurationstring(Sensor.Werkseinstellungen)
         Sensorkonfiguration_vor_Änderungen.AusKonfigurationstring(Sensor.Werkseinstellungen)
         Dim f As New frm_Hauptformular
-        Privat(f, "WeiterbehandlungNachFestgelegtemSensor")
-        Privat(f, "Offlinebetrieb_umschalten")
+        OnlineTests.Privat(f, "WeiterbehandlungNachFestgelegtemSensor")
+        OnlineTests.Privat(f, "Offlinebetrieb_umschalten")
         f.tsb_Sensorausgabe.Checked = True
         f.tb_Entfernung.Value = 1100
         Assert.Equal("1100", f.lbl_Ausgabe_Entfernung.Text)

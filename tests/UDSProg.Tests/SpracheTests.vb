@@ -39,6 +39,7 @@ Public Class SpracheTests
         gesamte_Sprachdatei = Sprachdatei()
         Programmeinstellungen = New cls_Programmeinstellungen
         Programmeinstellungen.laden()
+        Sensor = Nothing
         Dim f As New frm_Hauptformular
         f.tsb_Sprache_Francais.PerformClick()
         Assert.Equal(2, Programmeinstellungen.mySprache)
