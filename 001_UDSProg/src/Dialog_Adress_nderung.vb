@@ -58,6 +58,7 @@ Public Class frm_SensoradressierungÄndern
     Private Sub rbBroadcast_CheckedChanged(sender As Object, e As EventArgs) Handles rbBroadcast.CheckedChanged
         nudAdresseAlsASCCode.Enabled = Not rbBroadcast.Checked
         tstAdresseAlsZeichen.Enabled = Not rbBroadcast.Checked
+        OK_Button.Enabled = rbBroadcast.Checked Or tstAdresseAlsZeichen.Text.Length = 1
         ' The hint appears at most once per dialog instance.
         If rbAdresse.Checked And HinweisGezeigt = False Then
             MsgBox(Sprache(253), MsgBoxStyle.Information)

@@ -329,8 +329,8 @@ Partial Public Class frm_Hauptformular
 
         Else
 
-            'bei Modus "Ein-Bit-Empfang" gibt es nichts zu tun!
-            If Not (Empfangsmodus = enum_Empfangsmodus.Offlinebetrieb Or Empfangsmodus = enum_Empfangsmodus.NurDirektfenster) Then
+            'bei Modus "Offlinebetrieb" gibt es nichts auszugeben!
+            If Not (Empfangsmodus = enum_Empfangsmodus.Offlinebetrieb) Then
 
 
                 'Ausgabe in Empfangsfenster: RTX - Duplex und Sine

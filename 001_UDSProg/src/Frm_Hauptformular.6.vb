@@ -96,7 +96,12 @@ Partial Public Class frm_Hauptformular
             .ValidateNames = True
         End With
         If dlg_SaveDateiname.ShowDialog() = DialogResult.OK Then
-            ' The writer is closed so the temporary file can be moved.
+            ' The writer is closed so the temporary file can be moved. Before the first reading,
+            ' or after an earlier save, the file holds only the header.
+            If sw_Messwerte Is Nothing OrElse Not File.Exists(TempVz & "Messwerte") Then
+                sw_Messwerte = File.CreateText(TempVz & "Messwerte")
+                sw_Messwerte.WriteLine(Sprache(60) & ";" & Sprache(61) & ";ms;" & Sprache(22) & ";" & Sprache(202))
+            End If
             sw_Messwerte.Flush()
             sw_Messwerte.Close()
             ' File.Move does not overwrite an existing file. The dialog has already asked the user
@@ -165,9 +170,9 @@ Partial Public Class frm_Hauptformular
             End If
         End If
         If Not LetzerVerwendeterPort = "" Then
-            ' Stores only the fourth character of the port name, for example "COM3" gives "3". The
-            ' name must have at least four characters.
-            cls_Programmeinstellungen.WriteIni("Port", LetzerVerwendeterPort.Substring(3, 1))
+            ' Stores the port name from its fourth character on, for example "COM12" gives "12".
+            ' The name must have at least four characters.
+            cls_Programmeinstellungen.WriteIni("Port", LetzerVerwendeterPort.Substring(3))
         End If
         tim_Messwerte_speichern.Stop()
         If Not sw_Messwerte Is Nothing Then
@@ -286,7 +291,7 @@ Partial Public Class frm_Hauptformular
         Try
             Dim targetURL As String = CType(sender, LinkLabel).Text
 
-            If Not targetURL.StartsWith("http://") Then
+            If Not targetURL.StartsWith("http://") And Not targetURL.StartsWith("https://") Then
                 targetURL = "http://" & targetURL
             End If
             System.Diagnostics.Process.Start(targetURL)

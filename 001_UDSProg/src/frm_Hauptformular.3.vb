@@ -14,13 +14,15 @@ Partial Public Class frm_Hauptformular
         debugmode = IO.File.Exists(App_Path() & "\debug") 'Wenn die dummy-Datei "debug" vorhanden ist: Programm in Modus debug schalten.
         TextBox1.Visible = debugmode
         ' The process is looked up by name. The ".vshost" name is tried only when no "UDSProg"
-        ' process is found.
+        ' process is found, and the program's own process when neither is.
         Dim empf_Prozesse As Process() = System.Diagnostics.Process.GetProcessesByName("UDSProg")
         If empf_Prozesse.Length = 0 Then
             empf_Prozesse = System.Diagnostics.Process.GetProcessesByName("UDSProg.vshost")
         End If
         If empf_Prozesse.Length > 0 Then
             eigenerProzess = empf_Prozesse(0)
+        Else
+            eigenerProzess = Process.GetCurrentProcess()
         End If
 
         ' The counter instance is chosen by process name, so this line needs eigenerProzess from
@@ -113,8 +115,8 @@ Partial Public Class frm_Hauptformular
         Schaltpunkt1.Initialisierung_nach_Sensoränderung(Sensor.MaxRange)
         Schaltpunkt2.Initialisierung_nach_Sensoränderung(Sensor.MaxRange)
 
-        Schaltpunkt1.Konfiguration_darstellen(Sensorkonfiguration.SP1_Schließer, Sensorkonfiguration.SP1_Position, Sensorkonfiguration.SP1_Hysterese, rb_Schaltpunkte_Art_Bereichsüberwachung.Checked)
-        Schaltpunkt2.Konfiguration_darstellen(Sensorkonfiguration.SP2_Schließer, Sensorkonfiguration.SP2_Position, Sensorkonfiguration.SP2_Hysterese, rb_Schaltpunkte_Art_Bereichsüberwachung.Checked)
+        Schaltpunkt1.Konfiguration_darstellen(Sensorkonfiguration.SP1_Schließer, Sensorkonfiguration.SP1_Position, Sensorkonfiguration.SP1_Hysterese, Sensorkonfiguration.Schaltpunkte_Art)
+        Schaltpunkt2.Konfiguration_darstellen(Sensorkonfiguration.SP2_Schließer, Sensorkonfiguration.SP2_Position, Sensorkonfiguration.SP2_Hysterese, Sensorkonfiguration.Schaltpunkte_Art)
 
         ' The two radio buttons are always set to opposite states. Schaltpunkte_Art = False means
         ' Grenzschalter.

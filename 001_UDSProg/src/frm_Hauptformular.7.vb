@@ -385,9 +385,8 @@ Partial Public Class frm_Hauptformular
         ' Sensorkonfiguration_vor_Änderungen klonen, um neue Änderung als letzte abspeichern zu können
         Sensorkonfiguration_vor_Änderungen = Sensorkonfiguration.klonen
         btn_Programmieren_aktivieren_oder_deaktivieren()
-        ' The input box text is sent to the port as typed, ended by a carriage return, without
-        ' going through Schreiben.
-        sp.Write(txt_Eingabe.Text & vbCr)
+        ' The save command W is sent at once, without going through Schreiben.
+        SchreibenWirklich("W")
         Warten(200)
     End Sub
 

@@ -243,6 +243,7 @@ Partial Public Class frm_Hauptformular
                 SensorFestlegen()
             End If
         End If
+        f.Dispose()
     End Sub
     Private Sub tsb_Autoentfernung_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsb_Autoentfernung.CheckedChanged
         tim_Autoentfernung.Enabled = tsb_Autoentfernung.Checked
@@ -299,8 +300,8 @@ Partial Public Class frm_Hauptformular
                 Exit Sub
             Else
                 timSchreibenInArbeitsspeicherDesSensorsWiederErlauben.Interval = 1000
-                ' If the sensor cannot be put on hold, nothing is sent and the command stays first
-                ' in the list.
+                ' If the sensor cannot be put on hold, nothing is sent, the command stays first
+                ' in the list and the gate opens again for the next call.
                 If Sensorkonfiguration.Sensor_in_Hold_schalten() Then 'Falls Sensor nicht im Hold, dann Sensor auf Hold schalten.
                     SchreibenWirklich(Befehlsliste(0))
                     Befehlsliste.RemoveAt(0)
@@ -312,6 +313,7 @@ Partial Public Class frm_Hauptformular
                     timSchreibenInArbeitsspeicherDesSensorsWiederErlauben.Start()
                     Exit Sub
                 End If
+                DarfInSensorGeschriebenWerden = True
             End If
         End If
         IstGeradeAmSenden = False

@@ -496,7 +496,7 @@ Zurück:
                 GoTo Zurück
             End If
         End Function
-        Friend Function InArbeitsspeicherDesSensorsSchreiben(ByVal KonfigurationVorÄnderungen As cls_Sensorkonfiguration) As Boolean
+        Friend Function InArbeitsspeicherDesSensorsSchreiben(ByRef KonfigurationVorÄnderungen As cls_Sensorkonfiguration) As Boolean
             'im Arbeitsspeicher des Sensors muss die Sensorkonfiguration neu abgefragt werden, da der Sensor nur Daten, 
             'die sich im Arbeitsspeicher befinden immer wieder ausgibt
             Dim Inf_Nummer As Integer
@@ -1188,8 +1188,11 @@ Zurück:
         ' -5.
         Do
             Groesse_aktuelle_Schrift += Inkrement
-            Dim size As SizeF = loc_Graphics.MeasureString(empf_Label.Text, New Font(empf_Label.Font.FontFamily, Groesse_aktuelle_Schrift))
+            Dim loc_Schrift As New Font(empf_Label.Font.FontFamily, Groesse_aktuelle_Schrift)
+            Dim size As SizeF = loc_Graphics.MeasureString(empf_Label.Text, loc_Schrift)
+            loc_Schrift.Dispose()
             If size.Width > empf_Label.Width Or size.Height > empf_Label.Height Then
+                loc_Graphics.Dispose()
                 Return CInt(Groesse_aktuelle_Schrift - Inkrement * 1.5)
             End If
 
@@ -1425,7 +1428,7 @@ Zurück:
             MyBase.UpButton()
         End Sub
         Public Overrides Sub DownButton()
-            ValueChanger = enum_NUDValueChanger.Maus
+            If ValueChanger <> enum_NUDValueChanger.Taste Then ValueChanger = enum_NUDValueChanger.Maus
             MyBase.DownButton()
         End Sub
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)

@@ -64,12 +64,15 @@ Partial Class uc_Schaltpunkt
     ''' <summary>
     ''' The hysteresis range depends on the kind: 0..255 for a switch point (counted in 1 mm or 10
     ''' mm steps) and 0..10000 for the analog span. The slider and the number field get the same
-    ''' maximum because each ValueChanged copies one into the other.
+    ''' maximum because each ValueChanged copies one into the other. A switch point's position
+    ''' reaches 1.2 times the sensor's range, as the validity check and the direct window allow.
     ''' </summary>
     Friend Sub Initialisierung_nach_Sensoränderung(ByVal Position_Max As Int32)
         'Position_Max enthält das neue Max. Sensormaß
         Select Case my_Art
             Case enum_Art.Schaltpunkt
+                tb_Position.Maximum = CInt(Position_Max * 1.2)
+                nud_Position.Maximum = tb_Position.Maximum
                 tb_Hysterese.Maximum = 255
                 nud_Hysterese.Maximum = 255
 
@@ -109,7 +112,7 @@ Partial Class uc_Schaltpunkt
         If Token = False Then
             Token = True
             pb_graphische_Darstellung.Refresh()
-            RaiseEvent Schaltpunkt_Öffner_oder_Schließer_geändert(rb_NC.Checked)
+            RaiseEvent Schaltpunkt_Öffner_oder_Schließer_geändert(Not rb_NO.Checked)
             Token = False
         End If
     End Sub
@@ -232,6 +235,7 @@ Partial Class uc_Schaltpunkt
                     Case enum_Art.Schaltpunkt
 
                         .DrawString("U", schriftart, Brushes.Black, -2, 7)
+                        schriftart.Dispose()
                         schriftart = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Point, 0)
                         .DrawString("B", schriftart, Brushes.Black, 4, 13)
                         ' In this diagram the two switch points sit at the fixed positions x 95
@@ -479,6 +483,7 @@ Partial Class uc_Schaltpunkt
 
             End With
         End If
+        schriftart.Dispose()
     End Sub
 
 End Class

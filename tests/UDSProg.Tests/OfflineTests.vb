@@ -102,4 +102,62 @@ Public Class OfflineTests
         Assert.Equal("", f.lbl_Ausgabe_Entfernung.Text)
         f.Dispose()
     End Sub
+
+    Private Shared Function AlleControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(AlleControls(k)))
+    End Function
+
+    ' Job 11: the list saved before any reading and once more, through the save dialog.
+    <Fact>
+    Public Sub Messwertliste_speichern_vor_dem_ersten_Messwert_und_noch_einmal()
+        StartdatenLaden()
+        TempVz = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName & IO.Path.DirectorySeparatorChar
+        Dim f As New frm_Hauptformular
+        For Each datei As String In {TempVz & "erste.csv", TempVz & "zweite.csv"}
+            Using tim_Dateiname As New Timer With {.Interval = 300}
+                AddHandler tim_Dateiname.Tick, Sub()
+                                                   For Each dlg As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                                       AlleControls(dlg).OfType(Of ComboBox).First(Function(k) k.DropDownStyle = ComboBoxStyle.DropDown).Text = datei
+                                                       CType(dlg.AcceptButton, Button).PerformClick()
+                                                   Next
+                                               End Sub
+                tim_Dateiname.Start()
+                OnlineTests.Privat(f, "btn_Messwerte_speichern_Liste_speichern_Click", f, EventArgs.Empty)
+            End Using
+            Assert.StartsWith(Sprache(60) & ";" & Sprache(61), IO.File.ReadAllText(datei))
+        Next
+        f.Dispose()
+    End Sub
+
+    ' Job 3: a saved sensor number beyond the list falls back to the first sensor.
+    <Fact>
+    Public Sub Sensorwahl_mit_gespeicherter_Nummer_ausserhalb_der_Liste()
+        StartdatenLaden()
+        Programmeinstellungen = New cls_Programmeinstellungen
+        cls_Programmeinstellungen.WriteIni("Sensor", "9")
+        Dim wahl As New frm_Sensor_Wählen
+        wahl.Initialisierung()
+        Assert.Equal(0, wahl.lb_Sensoren.SelectedIndex)
+        Assert.Equal(0, wahl.AusgewählterSensor)
+        cls_Programmeinstellungen.WriteIni("Sensor", "0")
+        wahl.Dispose()
+    End Sub
+
+    ' Job 6: a switch point shows positions up to 1.2 times the sensor range, and NO/NC as displayed.
+    <Fact>
+    Public Sub Schaltpunkt_zeigt_Position_und_Schaltart_der_Konfiguration()
+        Dim sp As New uc_Schaltpunkt With {._Art = uc_Schaltpunkt.enum_Art.Schaltpunkt}
+        Dim gemeldet As New List(Of Boolean)
+        AddHandler sp.Schaltpunkt_Öffner_oder_Schließer_geändert, Sub(wert) gemeldet.Add(wert)
+        sp.Konfiguration_darstellen(False, 500, 10, False)
+        gemeldet.Clear()
+        sp.Konfiguration_darstellen(True, 500, 10, False)
+        Assert.True(gemeldet.Count > 0 And gemeldet.All(Function(w) w))
+        sp.Initialisierung_nach_Sensoränderung(10000)
+        sp.Konfiguration_darstellen(True, 11000, 10, False)
+        Assert.Equal(11000D, sp.nud_Position.Value)
+        sp.Initialisierung_nach_Sensoränderung(2500)
+        Assert.Equal(3000D, sp.nud_Position.Maximum)
+        sp.Dispose()
+    End Sub
 End Class

@@ -125,6 +125,23 @@ Public Class OnlineTests
         Assert.DoesNotContain("H300", neu)
         Assert.Contains("@#H20", neu)
         Assert.Equal(CByte(20), Sensormeldung(f).SP1_Hysterese)
+        ' The save button sends W, whatever the input box holds.
+        f.txt_Eingabe.Text = "@#H33"
+        vorher = Protokoll()
+        Privat(f, "tsb_Direktfenster_SpeichernDerEinstellung_Click", f, EventArgs.Empty)
+        Warten_mit_Nachrichten(300)
+        neu = Protokoll().Substring(vorher.Length)
+        Assert.Contains("@#W", neu)
+        Assert.DoesNotContain("H33", neu)
+    End Sub
+
+    <Fact>
+    Public Sub Direktfenster_zeigt_Empfang_im_Modus_NurDirektfenster()
+        Dim f As New frm_Hauptformular
+        Empfangsmodus = enum_Empfangsmodus.NurDirektfenster
+        Privat(f, "sp_Datenempfang_Weiterbehandlung", "P42-T4N")
+        Assert.Contains("P42-T4N", f.txt_Direktfenster_Ausgabe.Text)
+        f.Dispose()
     End Sub
 
     <Fact>
@@ -139,5 +156,24 @@ Public Class OnlineTests
         Dim liste = CType(Feld(f, "Befehlsliste").GetValue(f), List(Of String))
         Assert.Equal(New String() {"E3", "y7"}, liste.ToArray())
         f.Dispose()
+    End Sub
+
+    ' A sensor that does not answer the hold check (port closed) keeps the command queued, and the gate opens again.
+    <Fact>
+    Public Sub Befehlsschlange_bleibt_offen_wenn_Hold_scheitert()
+        OfflineTests.StartdatenLaden()
+        Dim f As frm_Hauptformular = UDSProg.My.MyProject.Forms.frm_Hauptformular
+        If f.sp IsNot Nothing AndAlso f.sp.IsOpen Then f.sp.Close()
+        f.timSchreibenInArbeitsspeicherDesSensorsWiederErlauben.Stop()
+        Offlinebetrieb = False
+        Sensorkonfiguration.AusKonfigurationstring(KonfigurationTests.Zeile)
+        Sensorkonfiguration_vor_Änderungen.AusKonfigurationstring(KonfigurationTests.Zeile)
+        Sensorkonfiguration.HLD = False
+        Feld(f, "ÄnderungenAnSensorSenden").SetValue(f, True)
+        Feld(f, "DarfInSensorGeschriebenWerden").SetValue(f, True)
+        CType(Feld(f, "Befehlsliste").GetValue(f), List(Of String)).Clear()
+        Assert.Equal(1, OfflineTests.Dialoge_schliessen(Sub() f.Schreiben("Y5")))
+        Assert.True(CBool(Feld(f, "DarfInSensorGeschriebenWerden").GetValue(f)))
+        Assert.Equal(New String() {"Y5"}, CType(Feld(f, "Befehlsliste").GetValue(f), List(Of String)).ToArray())
     End Sub
 End Class
