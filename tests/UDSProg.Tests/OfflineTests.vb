@@ -20,13 +20,14 @@ Public Class OfflineTests
         AnwenderkontaktdatenEinfüllen()
     End Sub
 
-    ' Runs a call that may open modal dialogs, closes each as it opens, and gives their number.
-    Friend Shared Function Dialoge_schliessen(ByVal Aufruf As Action) As Integer
+    ' Runs a call that may open modal dialogs, closes each as it opens (or gives it the answer), and gives their number.
+    Friend Shared Function Dialoge_schliessen(ByVal Aufruf As Action, Optional ByVal Antwort As Action(Of Form) = Nothing) As Integer
         Dim anzahl As Integer
         Using tim_Schliessen As New Timer With {.Interval = 200}
             AddHandler tim_Schliessen.Tick, Sub()
-                                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                                    If f.Modal Then anzahl += 1 : f.Close()
+                                                For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                                    anzahl += 1
+                                                    If Antwort Is Nothing Then f.Close() Else Antwort(f)
                                                 Next
                                             End Sub
             tim_Schliessen.Start()
@@ -114,16 +115,11 @@ Public Class OfflineTests
         TempVz = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName & IO.Path.DirectorySeparatorChar
         Dim f As New frm_Hauptformular
         For Each datei As String In {TempVz & "erste.csv", TempVz & "zweite.csv"}
-            Using tim_Dateiname As New Timer With {.Interval = 300}
-                AddHandler tim_Dateiname.Tick, Sub()
-                                                   For Each dlg As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                                       AlleControls(dlg).OfType(Of ComboBox).First(Function(k) k.DropDownStyle = ComboBoxStyle.DropDown).Text = datei
-                                                       CType(dlg.AcceptButton, Button).PerformClick()
-                                                   Next
-                                               End Sub
-                tim_Dateiname.Start()
-                OnlineTests.Privat(f, "btn_Messwerte_speichern_Liste_speichern_Click", f, EventArgs.Empty)
-            End Using
+            Dialoge_schliessen(Sub() OnlineTests.Privat(f, "btn_Messwerte_speichern_Liste_speichern_Click", f, EventArgs.Empty),
+                               Sub(dlg)
+                                   AlleControls(dlg).OfType(Of ComboBox).First(Function(k) k.DropDownStyle = ComboBoxStyle.DropDown).Text = datei
+                                   CType(dlg.AcceptButton, Button).PerformClick()
+                               End Sub)
             Assert.StartsWith(Sprache(60) & ";" & Sprache(61), IO.File.ReadAllText(datei))
         Next
         f.Dispose()
