@@ -16,7 +16,7 @@ if [ -z "${DISPLAY:-}" ]; then
 fi
 export LANG=de_DE.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs:$PATH" SENSOR_PROTOKOLL=$PWD/stubs/obj/sensor.log
 : > "$SENSOR_PROTOKOLL"
-mono stubs/Sensor/bin/Debug/net48/Sensor.exe "$(head -1 001_UDSProg/Zusatzdateien/Sensoren.dat | cut -d, -f5)" \
+mono stubs/Sensor/bin/Debug/net48/Sensor.exe "$(head -1 UDSProg/Zusatzdateien/Sensoren.dat | cut -d, -f5)" \
   "P42-T4N-AD-1C06000E (V1.0)" 1400 > "$SENSOR_PROTOKOLL" < /dev/null & pids+=($!)
 until [ -s "$SENSOR_PROTOKOLL" ]; do sleep 0.2; done
 unshare -m sh -c 'set -e; for d in /dev/ttyS* /dev/ttyUSB* /dev/ttyACM*; do if [ -e "$d" ]; then mount --bind "$1" "$d"; fi; done

@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 
 ' Job 12: the language file and the language menu.
 Public Class SpracheTests
-    Friend Shared ReadOnly Quellordner As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "001_UDSProg", "src")
+    Friend Shared ReadOnly Quellordner As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "UDSProg", "src")
 
     Friend Shared Function Sprachdatei() As cls_CSVDatei
         Dim datei As New cls_CSVDatei
