@@ -22,8 +22,8 @@ Imports System.Security.Permissions
             Dim destdir As String = Path.GetDirectoryName(Path.GetDirectoryName(Path.GetDirectoryName(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData))) & "\CalroLix GmbH\UDSProg\"
             If Not Directory.Exists(destdir) Then Directory.CreateDirectory(destdir)
             If Directory.Exists(dir) Then
-                For Each datension As String In Directory.GetFiles(dir)
-                    File.Copy(datension, destdir + Path.GetFileName(datension), True)
+                For Each Datei As String In Directory.GetFiles(dir)
+                    File.Copy(Datei, destdir + Path.GetFileName(Datei), True)
                 Next
             Else
                 MsgBox("Der Ordner " & dir & " existiert nicht. Die Zusatzdateien konnten nicht kopiert werden. UDSProg wird möglicherweise nicht funktionieren.")

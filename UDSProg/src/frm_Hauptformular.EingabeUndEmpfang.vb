@@ -65,7 +65,7 @@ Partial Public Class frm_Hauptformular
 
 
                                 Programmeinstellungen.Sensoradressierung = ASC_CP437(txt_Eingabe.Text.Chars(1))
-                                cls_Programmeinstellungen.WriteIni("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
+                                cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
                                 'Sensorausgabe ggf. abschalten
                                 If tsb_Sensorausgabe.Checked Then tsb_Sensorausgabe.Checked = False
 
@@ -86,7 +86,7 @@ Partial Public Class frm_Hauptformular
                                 If Sensor_suchen.Ergebnis = enum_SensorSuchenErgebnis.Abgebrochen Or Sensor_suchen.Ergebnis = enum_SensorSuchenErgebnis.KeineAntwort Then
                                     MsgBox(Sprache(264)) ' --> "Unter diesem Port ist kein Sensor mehr vorhanden!"
                                     Programmeinstellungen.Sensoradressierung = 35
-                                    cls_Programmeinstellungen.WriteIni("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
+                                    cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
                                     SensorFestlegen()
                                     txt_Eingabe.Text = ""
                                     Exit Sub
@@ -111,12 +111,12 @@ Partial Public Class frm_Hauptformular
                         Case Is >= 0
                             'rtBEfehl in {"1", "2"}
                             If zahl.Length = 0 Then
-                                MsgBox(Sprache(213) & Buchstabe & Sprache(214) & CType(Sensor.MinRange, Integer) & Sprache(215) & Sensor.MaxRange * 1.2 & ".") '--> In Sprache:  "Die Eingabe für den Buchstaben", "muß eine Zahl zwischen zwischen", "und" und "sein."
+                                MsgBox(Sprache(213) & Buchstabe & Sprache(214) & Sensor.MinRange & Sprache(215) & Sensor.MaxRange * 1.2 & ".") '--> In Sprache:  "Die Eingabe für den Buchstaben", "muß eine Zahl zwischen zwischen", "und" und "sein."
                                 Exit Sub
                             End If
 
                             If ist_Text_Zahl_zwischen_zwei_Werten(zahl, Sensor.MinRange, CType(Sensor.MaxRange * 1.2, Short)) = False Then
-                                MsgBox(Sprache(223) & Buchstabe & Sprache(216) & CType(Sensor.MinRange, Integer) & Sprache(215) & Sensor.MaxRange * 1.2 & ".", MsgBoxStyle.Exclamation) '--> In Sprache:  "Die Eingabe für den Buchstaben", "sollte eine Zahl zwischen einstellen?" und "sein."
+                                MsgBox(Sprache(223) & Buchstabe & Sprache(216) & Sensor.MinRange & Sprache(215) & Sensor.MaxRange * 1.2 & ".", MsgBoxStyle.Exclamation) '--> In Sprache:  "Die Eingabe für den Buchstaben", "sollte eine Zahl zwischen einstellen?" und "sein."
                                 Exit Sub
                             End If
                     End Select
@@ -549,10 +549,10 @@ Partial Public Class frm_Hauptformular
             Dim Effektivwert As Double = (Analoga - Analogb) / Sensorkonfiguration.Analogausgang_Spanne
             Dim Y_Achsenabschnitt As Single = Analogb - Effektivwert * Sensorkonfiguration.Analogausgang_Offset
 
-            Dim AnalogWert As Single = CType(Math.Round(Effektivwert * CType(Entfernung_dec, Integer) + Y_Achsenabschnitt, 2), Single)
+            Dim AnalogWert As Single = CType(Math.Round(Effektivwert * Entfernung_dec + Y_Achsenabschnitt, 2), Single)
 
             'Fehlermeldungen abfangen
-            If AnalogWert < Analogb Or CType(Entfernung_dec, Integer) < Sensor.MinRange Then AnalogWert = Analogb
+            If AnalogWert < Analogb Or Entfernung_dec < Sensor.MinRange Then AnalogWert = Analogb
             If AnalogWert > Analoga Then AnalogWert = Analoga
 
             ' Inversion mirrors the value inside the band from live zero to full scale. On 4 to 20

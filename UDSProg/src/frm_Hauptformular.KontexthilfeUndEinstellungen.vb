@@ -497,8 +497,6 @@ Partial Public Class frm_Hauptformular
                                                              ByVal e As System.EventArgs) _
     Handles cb_Hysterese_Maßeinheit.SelectedIndexChanged
         Sensorkonfiguration.Hysterese_Maßeinheit = cb_Hysterese_Maßeinheit.SelectedIndex
-        Dim alteWert As String = Sensorkonfiguration.Hysterese_Maßeinheit.ToString
-        Dim neueWert As String = Sensorkonfiguration_vor_Änderungen.Hysterese_Maßeinheit.ToString
         ' Mode register 2 is sent with command N, converted the same way as mode register 1.
         Schreiben("N" & CStr(HexByteString_zu_Wert(Bitarray_zu_HexByteString(Sensorkonfiguration.Moderegister2))))
         ' An item must be selected: at SelectedIndex -1, SelectedItem is Nothing and ToString

@@ -55,7 +55,7 @@ Partial Public Class frm_Hauptformular
         ' index. Any other setting leaves Sprache at Nothing and falls through to the culture
         ' check.
         If Programmeinstellungen.mySprache = Sprachen.deutsch Or Programmeinstellungen.mySprache = Sprachen.englisch Or Programmeinstellungen.mySprache = Sprachen.französisch Then
-            Sprache = gesamte_Sprachdatei.Spalte(CInt(Programmeinstellungen.mySprache))
+            Sprache = gesamte_Sprachdatei.Spalte(Programmeinstellungen.mySprache)
         End If
         If Sprache Is Nothing Then
             Programmeinstellungen.mySprache = Sprachen.englisch
@@ -69,7 +69,7 @@ Partial Public Class frm_Hauptformular
                 Case "fr"
                     Programmeinstellungen.mySprache = Sprachen.französisch
             End Select
-            Sprache = gesamte_Sprachdatei.Spalte(CInt(Programmeinstellungen.mySprache))
+            Sprache = gesamte_Sprachdatei.Spalte(Programmeinstellungen.mySprache)
         End If
 
         If IO.File.Exists(Anwendungsdatenverzeichnis & "logo.bmp") Then

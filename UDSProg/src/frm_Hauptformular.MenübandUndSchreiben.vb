@@ -45,7 +45,7 @@ Partial Public Class frm_Hauptformular
         If cb_erweiterte_Sensorkonfiguration_Zahlensystem_der_Entfernungsausgabe.SelectedIndex = 0 Then 'Dezimalausgabe gewählt
             sp_Datenempfang_Weiterbehandlung(tb_Entfernung.Value.ToString.PadLeft(4, "0"c))
         Else
-            sp_Datenempfang_Weiterbehandlung(Hex(tb_Entfernung.Value).ToString.PadLeft(4, "0"c))
+            sp_Datenempfang_Weiterbehandlung(Hex(tb_Entfernung.Value).PadLeft(4, "0"c))
         End If
     End Sub
     Private Sub cb_Mittelwertbildung_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Mittelwertbildung.CheckedChanged
@@ -80,7 +80,7 @@ Partial Public Class frm_Hauptformular
         Programmeinstellungen.mySprache = CInt(CType(sender, ToolStripMenuItem).Tag)
         Sprache = gesamte_Sprachdatei.Spalte(Programmeinstellungen.mySprache)
         Sprache_zuweisen()
-        cls_Programmeinstellungen.WriteIni("Sprache", Programmeinstellungen.mySprache.ToString)
+        cls_Programmeinstellungen.Einstellung_speichern("Sprache", Programmeinstellungen.mySprache.ToString)
 
         ' Text widths change with the language, so the distance controls are placed again.
         OfflinebetriebEntfernungsschaltflächenPositionieren()
@@ -114,7 +114,7 @@ Partial Public Class frm_Hauptformular
                     If Programmeinstellungen IsNot Nothing AndAlso Programmeinstellungen.Sensoradressierung <> &H23 Then
                         'war beim letzten Programmende eine Adressierung festgelegt?
                         Programmeinstellungen.Sensoradressierung = Sensorkonfiguration.Adresse
-                        cls_Programmeinstellungen.WriteIni("Sensoradressierung", CStr(Programmeinstellungen.Sensoradressierung))
+                        cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", CStr(Programmeinstellungen.Sensoradressierung))
                         HauptformularTitelSetzen(sp)
                     End If
                     Sensorkonfiguration.InArbeitsspeicherDesSensorsSchreiben(Sensorkonfiguration_vor_Änderungen)
@@ -236,7 +236,7 @@ Partial Public Class frm_Hauptformular
         End If
         Dim f As New frm_SensoradressierungÄndern
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-            cls_Programmeinstellungen.WriteIni("Sensoradressierung", CStr(Programmeinstellungen.Sensoradressierung))
+            cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", CStr(Programmeinstellungen.Sensoradressierung))
             If Offlinebetrieb = False Then
                 If tsb_Sensorausgabe.Checked Then tsb_Sensorausgabe.Checked = False
                 Application.DoEvents()
@@ -291,7 +291,7 @@ Partial Public Class frm_Hauptformular
             ' A sensor already on hold is left there. Otherwise it is put on hold for this one
             ' command and switched back to run afterwards.
             If Sensorkonfiguration.HLD Then
-                timSchreibenInArbeitsspeicherDesSensorsWiederErlauben.Interval = 250
+                timSchreibenInArbeitsspeicherDesSensorsWiederErlauben.Interval = PauseZwischenAnSensorSenden
                 SchreibenWirklich(Befehlsliste(0))
                 Befehlsliste.RemoveAt(0)
                 btn_Programmieren_aktivieren_oder_deaktivieren()
@@ -372,7 +372,7 @@ Partial Public Class frm_Hauptformular
         ' setting file is left unchanged.
         If Programmeinstellungen IsNot Nothing AndAlso Programmeinstellungen.Sensoradressierung <> &H23 Then 'war beim letzten Programmende eine Adressierung festgelegt?
             Programmeinstellungen.Sensoradressierung = Sensorkonfiguration.Adresse
-            cls_Programmeinstellungen.WriteIni("Sensoradressierung", CStr(Programmeinstellungen.Sensoradressierung))
+            cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", CStr(Programmeinstellungen.Sensoradressierung))
             HauptformularTitelSetzen(sp)
         End If
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class frm_Hauptformular
             ' When a "debug" file exists in the program folder, memory and CPU load are appended
             ' as two extra columns. The header does not list them. The check runs for every
             ' reading.
-            If File.Exists(App_Path.ToString & "\debug") Then
+            If File.Exists(App_Path() & "\debug") Then
                 sw_Messwerte.WriteLine(aktuelle_Anzahl_Messwerte & ";" & jetzt.ToString & ";" & jetzt.Millisecond & ";" & Messwert.Trim("$"c) & ";" & sensorausgabemodus & ";" & Speicherauslastung() & ";" & Prozessorauslastung())
             Else
                 sw_Messwerte.WriteLine(aktuelle_Anzahl_Messwerte & ";" & jetzt.ToString & ";" & jetzt.Millisecond & ";" & Messwert.Trim("$"c) & ";" & sensorausgabemodus)
@@ -136,7 +136,7 @@ Partial Public Class frm_Hauptformular
                 ' unchanged.
                 If Not Programmeinstellungen Is Nothing AndAlso Not Programmeinstellungen.Sensoradressierung = &H23 Then
                     Programmeinstellungen.Sensoradressierung = Sensorkonfiguration_vor_Änderungen.Adresse
-                    cls_Programmeinstellungen.WriteIni("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
+                    cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
                     HauptformularTitelSetzen(Me.sp)
                 End If
                 tsb_Sensorausgabe.Checked = False
@@ -172,7 +172,7 @@ Partial Public Class frm_Hauptformular
         If Not LetzerVerwendeterPort = "" Then
             ' Stores the port name from its fourth character on, for example "COM12" gives "12".
             ' The name must have at least four characters.
-            cls_Programmeinstellungen.WriteIni("Port", LetzerVerwendeterPort.Substring(3))
+            cls_Programmeinstellungen.Einstellung_speichern("Port", LetzerVerwendeterPort.Substring(3))
         End If
         tim_Messwerte_speichern.Stop()
         If Not sw_Messwerte Is Nothing Then
@@ -273,7 +273,7 @@ Partial Public Class frm_Hauptformular
         If cb_erweiterte_Sensorkonfiguration_Zahlensystem_der_Entfernungsausgabe.SelectedIndex = 0 Then
             sp_Datenempfang_Weiterbehandlung((akt_Entfernung).ToString.PadLeft(4, "0"c))
         Else
-            sp_Datenempfang_Weiterbehandlung(Hex(akt_Entfernung).ToString.PadLeft(4, "0"c))
+            sp_Datenempfang_Weiterbehandlung(Hex(akt_Entfernung).PadLeft(4, "0"c))
         End If
     End Sub
 

@@ -68,11 +68,11 @@ Partial Public Class frm_Hauptformular
         tsb_Sprache_Deutsch.Text = gesamte_Sprachdatei.Überschriften(0)
         ' Language index 0, 1, 2 matches the heading index in the language file; only the selected
         ' item is checked here, the others are not cleared.
-        If Programmeinstellungen.mySprache = 0 Then tsb_Sprache_Deutsch.Checked = True
+        If Programmeinstellungen.mySprache = Sprachen.deutsch Then tsb_Sprache_Deutsch.Checked = True
         tsb_Sprache_English.Text = gesamte_Sprachdatei.Überschriften(1)
-        If Programmeinstellungen.mySprache = 1 Then tsb_Sprache_English.Checked = True
+        If Programmeinstellungen.mySprache = Sprachen.englisch Then tsb_Sprache_English.Checked = True
         tsb_Sprache_Francais.Text = gesamte_Sprachdatei.Überschriften(2)
-        If Programmeinstellungen.mySprache = 2 Then tsb_Sprache_Francais.Checked = True
+        If Programmeinstellungen.mySprache = Sprachen.französisch Then tsb_Sprache_Francais.Checked = True
 
         'Reiter 4  - erweiterte Sensorkonfiguration
         lbl_Messzykluszeit.Text = mod_Haupt.Sprache(31)
@@ -200,21 +200,21 @@ Partial Public Class frm_Hauptformular
 
     Private Sub WeiterbehandlungNachFestgelegtemSensor()
         If Sensor.IstNeuer = True Then
-            Dim ASII As New frm_ErweiterteMessagebox
-            ASII.Text = mod_Haupt.Sprache(207)
-            ASII.Label1.Text = mod_Haupt.Sprache(208)
-            ASII.btn_OK.Text = mod_Haupt.Sprache(209)
-            ASII.btn_Abbrechen.Text = mod_Haupt.Sprache(210)
-            Select Case ASII.ShowDialog()
+            Dim Messagebox As New frm_ErweiterteMessagebox
+            Messagebox.Text = mod_Haupt.Sprache(207)
+            Messagebox.Label1.Text = mod_Haupt.Sprache(208)
+            Messagebox.btn_OK.Text = mod_Haupt.Sprache(209)
+            Messagebox.btn_Abbrechen.Text = mod_Haupt.Sprache(210)
+            Select Case Messagebox.ShowDialog()
                 ' OK means voltage (1, shown as "V") and Cancel means current (2, shown as "mA");
                 ' any other dialog result leaves the value unchanged.
                 Case Windows.Forms.DialogResult.OK : Sensor.Analogausgang_Spannung_oder_Strom = 1
                 Case Windows.Forms.DialogResult.Cancel : Sensor.Analogausgang_Spannung_oder_Strom = 2
             End Select
         Else
-            ' Only a known sensor's identifier is saved in the INI file; new sensors are not
+            ' Only a known sensor's identifier is saved in the settings; new sensors are not
             ' stored.
-            cls_Programmeinstellungen.WriteIni("Sensor", Programmeinstellungen.Sensorkennzahl.ToString)
+            cls_Programmeinstellungen.Einstellung_speichern("Sensor", Programmeinstellungen.Sensorkennzahl.ToString)
         End If
         ' Sensor properties set the position controls' limits, so they are shown before the
         ' configuration values.
@@ -239,15 +239,15 @@ Partial Public Class frm_Hauptformular
                     If Offlinebetrieb = True Then
                         MsgBox(Sprache(88))
                     Else
-                        Dim SASSasfA As New frm_ErweiterteMessagebox
-                        SASSasfA.Text = mod_Haupt.Sprache(242)
-                        SASSasfA.Label1.Text = mod_Haupt.Sprache(266)
-                        SASSasfA.btn_OK.Text = mod_Haupt.Sprache(66)
-                        SASSasfA.btn_Abbrechen.Text = mod_Haupt.Sprache(49)
-                        SASSasfA.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+                        Dim Messagebox As New frm_ErweiterteMessagebox
+                        Messagebox.Text = mod_Haupt.Sprache(242)
+                        Messagebox.Label1.Text = mod_Haupt.Sprache(266)
+                        Messagebox.btn_OK.Text = mod_Haupt.Sprache(66)
+                        Messagebox.btn_Abbrechen.Text = mod_Haupt.Sprache(49)
+                        Messagebox.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
                         ' Cancel here ends the whole program through End, which stops at once
                         ' without raising the forms' closing events; OK switches to offline mode.
-                        If SASSasfA.ShowDialog = Windows.Forms.DialogResult.Cancel Then End
+                        If Messagebox.ShowDialog = Windows.Forms.DialogResult.Cancel Then End
                         Offlinebetrieb = True
                     End If
                 End If
@@ -283,7 +283,7 @@ Partial Public Class frm_Hauptformular
                                 ' broadcast result; later starts take the first branch of this
                                 ' Select.
                                 Programmeinstellungen.Sensoradressierung = 35
-                                cls_Programmeinstellungen.WriteIni("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
+                                cls_Programmeinstellungen.Einstellung_speichern("Sensoradressierung", Programmeinstellungen.Sensoradressierung)
                             Else
                                 ' Declining the broadcast result is reported as Abgebrochen, so
                                 ' the caller treats it like an unfound sensor even though one

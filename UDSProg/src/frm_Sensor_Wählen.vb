@@ -21,7 +21,7 @@ Public Class frm_Sensor_Wählen
         ' -1 means no sensor is set, so the saved "Sensor" entry is used; the first item is the
         ' fallback, also for a number beyond the sensor list.
         If Programmeinstellungen.Sensorkennzahl = -1 Then   'es wurde noch kein Sensor initialisiert -> Initialisierung aus Konfig-Datei lesen  
-            Dim SensorNummer As String = cls_Programmeinstellungen.Einstellung_aus_Zeile_laden("Sensor")
+            Dim SensorNummer As String = cls_Programmeinstellungen.Einstellung_laden("Sensor")
             If SensorNummer IsNot Nothing AndAlso ist_Text_eine_Dezimalzahl(SensorNummer) AndAlso CInt(SensorNummer) < SensornenamenEingestellterAnwender.Count Then
                 Me.lb_Sensoren.SelectedIndex = SensorkennzahlInSensorNummerInListeUmwandeln(SensorNummer)
             Else

@@ -100,7 +100,6 @@ Public Class frm_Sensor_suchen
                     ' Characters 10 and 11 are the last two hex digits of the second group, one
                     ' byte. With the start CR LF "$1234$AB7F$", this takes "7F".
                     RegisterN = HexByteString_zu_Bitarray(KonfigAnfang.Substring(10, 2))
-                    Dim RegisterN_als_HexString As String = Bitarray_zu_HexByteString(RegisterN)
                     RegisterN.Item(7) = True 'damit der Sensor in den Kommunikationsverbindungsmodus geht.
 
                     Threading.Thread.Sleep(200)

@@ -96,12 +96,12 @@ Module mod_Haupt
                 mySprache = -1
             End If
         End Sub
-        Friend Shared Function Einstellung_aus_Zeile_laden(ByVal Schlüsselname As String) As String
+        Friend Shared Function Einstellung_laden(ByVal Schlüsselname As String) As String
             ' The key must already exist, otherwise this throws. laden creates it.
             Dim loc_Registrierungsschlüssel As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\UDSProg")
             Return CStr(loc_Registrierungsschlüssel.GetValue(Schlüsselname))
         End Function
-        Public Shared Sub WriteIni(ByVal Key As String, ByVal Value As String)
+        Public Shared Sub Einstellung_speichern(ByVal Key As String, ByVal Value As String)
             ' Registry key names are not case-sensitive, so this writes to the same key that laden
             ' reads.
             Registry.SetValue("HKEY_CURRENT_USER\Software\UDSPROG", Key, Value)
@@ -399,7 +399,6 @@ Module mod_Haupt
             Offsetabgleich = HexByteString_zu_Wert(Konfigurationstring.Substring(3, 2))
             Moderegister1 = HexByteString_zu_Bitarray(Konfigurationstring.Substring(6, 2))
             Moderegister2 = HexByteString_zu_Bitarray(Konfigurationstring.Substring(8, 2))
-            Dim test1 As String = Bitarray_zu_HexByteString(Moderegister2)
             Zykluszeit_und_Fenster = HexByteString_zu_Bitarray(Konfigurationstring.Substring(11, 2))
             Sendezeit = HexByteString_zu_Wert(Konfigurationstring.Substring(13, 2))
             Underrange = HexByteString_zu_Wert(Konfigurationstring.Substring(16, 2))
@@ -432,8 +431,6 @@ Module mod_Haupt
                     ' change, because it compares all of Moderegister2.
                     HLD = True
                     Sensorkonfiguration_vor_Änderungen.HLD = True
-                    Dim loc_String_HOLD_neu As String = Sensorkonfiguration.Hysterese_Maßeinheit.ToString
-                    Dim loc_String_HOLD_alt As String = Sensorkonfiguration_vor_Änderungen.Hysterese_Maßeinheit.ToString
                     Dim Erfolg As Boolean = HoldSchaltungPrüfen()
                     If Not Erfolg Then
                         MsgBox(Sprache(270), MsgBoxStyle.Exclamation)
@@ -451,8 +448,6 @@ Module mod_Haupt
             Dim loc_Empfangsmodus_zwischenzeitlich_gespeichert As enum_Empfangsmodus = Empfangsmodus
             Empfangsmodus = enum_Empfangsmodus.Porttest
             Empfang.Length = 0
-            Dim zu_testendes_Moderegister2_sicherung = Sensorkonfiguration.Moderegister2.Clone
-            Dim alt_Moderegister_2_als_String As String = Bitarray_zu_String(Moderegister2)
             Dim Inf_Nummer As Integer = 0
 Zurück:
             ' The register goes out as a decimal byte. For example, bits 0000 1001 give hex "09"
@@ -501,20 +496,12 @@ Zurück:
             'die sich im Arbeitsspeicher befinden immer wieder ausgibt
             Dim Inf_Nummer As Integer
             Dim klonSensorkonfiguration As cls_Sensorkonfiguration = KonfigurationVorÄnderungen.klonen
-            Dim Moderegister_1_alt As String
-            Dim Moderegister_2_alt As String
-            Dim Moderegister_1_neu As String
-            Dim Moderegister_2_neu As String
             Dim WartezeitArbeitINFO As Double = 100
             Dim loc_Empfangsmodus_zwischenzeitlich_gespeichert As enum_Empfangsmodus = Empfangsmodus
             ' Switches to Porttest and clears the buffer, so only replies to the commands below
             ' are parsed. The saved mode is put back on both exit paths.
             Empfangsmodus = enum_Empfangsmodus.Porttest
             Empfang.Length = 0
-            Moderegister_1_alt = Bitarray_zu_String(Moderegister1)
-            Moderegister_1_neu = Bitarray_zu_String(klonSensorkonfiguration.Moderegister1)
-            Moderegister_2_alt = Bitarray_zu_String(Moderegister2)
-            Moderegister_2_neu = Bitarray_zu_String(klonSensorkonfiguration.Moderegister2)
 Zurück:
             ' Until the first valid reply arrives, the comparison is against the pre-change
             ' snapshot, so only the fields the user changed are written.
@@ -634,10 +621,6 @@ Zurück:
         ''' set.
         ''' </summary>
         Friend Function ist_keine_Einstellung_geändert_worden() As Boolean
-            Dim Moderegister_1_alt As String = Bitarray_zu_String(Sensorkonfiguration_vor_Änderungen.Moderegister1)
-            Dim Moderegister_1_neu As String = Bitarray_zu_String(Moderegister1)
-            Dim Moderegister_2_alt As String = Bitarray_zu_String(Sensorkonfiguration_vor_Änderungen.Moderegister2)
-            Dim Moderegister_2_neu As String = Bitarray_zu_String(Moderegister2)
             Return Sensorkonfiguration_vor_Änderungen.Steigungsabgleich = Steigungsabgleich And
                     Sensorkonfiguration_vor_Änderungen.Offsetabgleich = Offsetabgleich And
                     sind_Bitarrays_gleich(Sensorkonfiguration_vor_Änderungen.Moderegister1, Moderegister1) And
@@ -714,7 +697,6 @@ Zurück:
             loc_cls_Sensorkonfiguration.Moderegister1 = New BitArray(8)
             loc_cls_Sensorkonfiguration.Moderegister2 = New BitArray(8)
             loc_cls_Sensorkonfiguration.Moderegister1 = CType(Moderegister1.Clone, BitArray)
-            Dim test1 As String = Bitarray_zu_HexByteString(Moderegister2)
             loc_cls_Sensorkonfiguration.Moderegister2 = CType(Moderegister2.Clone, BitArray)
             loc_cls_Sensorkonfiguration.Zykluszeit_und_Fenster = CType(Zykluszeit_und_Fenster.Clone, BitArray)
             loc_cls_Sensorkonfiguration.Sendezeit = Sendezeit
@@ -891,14 +873,10 @@ Zurück:
             Return Stringarray
         Catch ex As Exception
             MsgBox("Beim Lesen der Datei " & Filename & " ist ein Fehler aufgetreten" & CAnzahlDatensätze, MsgBoxStyle.Exclamation, "Fehler beim Laden")
-            Dim intarray(0) As Integer
-            intarray(0) = 1
-            FileClose(intarray)
+            FileClose(1)
             End
         Finally
-            Dim intarray(0) As Integer
-            intarray(0) = 1
-            FileClose(intarray)
+            FileClose(1)
         End Try
     End Function
     Friend Sub Schreiben_und_warten(ByVal Parameter As String)
@@ -931,16 +909,16 @@ Zurück:
     End Function
 
     Friend Function Wert_zu_HexString(ByVal Wert As Object) As String
-        Dim EinByteNeueKodierung As Short
+        Dim loc_Stellenzahl As Short
         Select Case Wert.GetType.ToString
             Case "System.Int16"
-                EinByteNeueKodierung = 4
+                loc_Stellenzahl = 4
             Case "System.Byte"
-                EinByteNeueKodierung = 2
+                loc_Stellenzahl = 2
         End Select
         ' Byte pads to 2 digits and Int16 to 4 (negative Int16 gives its two's-complement digits,
         ' -1 → "FFFF"). Any other type is not padded.
-        Return Hex(Wert).PadLeft(EinByteNeueKodierung, "0")
+        Return Hex(Wert).PadLeft(loc_Stellenzahl, "0")
     End Function
     ''' <summary>
     ''' Index 0 is the most significant bit. For example, "81" gives index 0 and index 7 set, so HLD
@@ -969,8 +947,8 @@ Zurück:
     End Function
     Friend Function Bitarray_zu_HexByteString(ByVal loc_bitarray As BitArray) As String
         Dim loc_Zeichenfolge As String = ""
-        For Each blaub As Boolean In loc_bitarray
-            If blaub Then
+        For Each loc_Bit As Boolean In loc_bitarray
+            If loc_Bit Then
                 loc_Zeichenfolge &= "1"
             Else
                 loc_Zeichenfolge &= "0"
@@ -981,8 +959,8 @@ Zurück:
     End Function
     Friend Function Bitarray_zu_String(ByVal loc_ba As BitArray) As String
         Dim loc_Zeichenfolge As String = ""
-        For Each blaub As Boolean In loc_ba
-            If blaub Then
+        For Each loc_Bit As Boolean In loc_ba
+            If loc_Bit Then
                 loc_Zeichenfolge &= "1"
             Else
                 loc_Zeichenfolge &= "0"
@@ -1088,36 +1066,32 @@ Zurück:
             Return loc_Ergebnisliste
         Catch ex As Exception
             MsgBox("Beim Lesen der Datei " & Filename & " ist ein Fehler aufgetreten", MsgBoxStyle.Exclamation, "Fehler beim Laden")
-            Dim loc_intarray(0) As Integer
-            loc_intarray(0) = 1
-            FileClose(loc_intarray)
+            FileClose(1)
             End
         Finally
-            Dim loc_intarray(0) As Integer
-            loc_intarray(0) = 1
-            FileClose(loc_intarray)
+            FileClose(1)
         End Try
     End Function
     Public Function Min_aus_Werten(ByVal ParamArray locWerte() As Integer) As Integer
         ' The start value also acts as a ceiling: values of 10000 and above, or no values at all,
         ' give 10000.
-        Dim location_Aktuelles_Minimum As Integer = 10000
-        For Each location_Wert As Integer In locWerte
-            If location_Wert < location_Aktuelles_Minimum Then
-                location_Aktuelles_Minimum = location_Wert
+        Dim loc_Aktuelles_Minimum As Integer = 10000
+        For Each loc_Wert As Integer In locWerte
+            If loc_Wert < loc_Aktuelles_Minimum Then
+                loc_Aktuelles_Minimum = loc_Wert
             End If
         Next
-        Return location_Aktuelles_Minimum
+        Return loc_Aktuelles_Minimum
     End Function
     Public Function Max_aus_Werten(ByVal ParamArray locWerte() As Integer) As Integer
         ' Negative values, or no values at all, give 0.
-        Dim location_Aktuelles_Maximum As Integer = 0
-        For Each location_Wert As Integer In locWerte
-            If location_Wert > location_Aktuelles_Maximum Then
-                location_Aktuelles_Maximum = location_Wert
+        Dim loc_Aktuelles_Maximum As Integer = 0
+        For Each loc_Wert As Integer In locWerte
+            If loc_Wert > loc_Aktuelles_Maximum Then
+                loc_Aktuelles_Maximum = loc_Wert
             End If
         Next
-        Return location_Aktuelles_Maximum
+        Return loc_Aktuelles_Maximum
     End Function
     Friend Sub HauptformularTitelSetzen(ByVal empf_sp As IO.Ports.SerialPort)
         If Not Sensor Is Nothing Then

@@ -45,8 +45,8 @@ Partial Class uc_Schaltpunkt
                     cb_Analogausgang_invertiert.Visible = False
                     lbl_Position.Text = "_Position_"
                     lbl_Hysterese.Text = "_Hysterese_"
-                    tb_Position.BackColor = System.Drawing.Color.FromArgb(CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(238, Byte), Integer))
-                    tb_Hysterese.BackColor = System.Drawing.Color.FromArgb(CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(238, Byte), Integer))
+                    tb_Position.BackColor = System.Drawing.Color.FromArgb(244, 244, 238)
+                    tb_Hysterese.BackColor = System.Drawing.Color.FromArgb(244, 244, 238)
                 Case enum_Art.Analogausgang
                     rb_NC.Visible = False
                     rb_NO.Visible = False
@@ -54,8 +54,8 @@ Partial Class uc_Schaltpunkt
                     lbl_Hysterese.Text = "_Spanne_"
                     lbl_Beschriftung_links.TextAlign = System.Drawing.ContentAlignment.MiddleRight
                     lbl_Beschriftung_rechts.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-                    tb_Position.BackColor = System.Drawing.Color.FromArgb(CType(CType(251, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer))
-                    tb_Hysterese.BackColor = System.Drawing.Color.FromArgb(CType(CType(251, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer))
+                    tb_Position.BackColor = System.Drawing.Color.FromArgb(251, 252, 252)
+                    tb_Hysterese.BackColor = System.Drawing.Color.FromArgb(251, 252, 252)
             End Select
             Invalidate()
         End Set
@@ -127,7 +127,7 @@ Partial Class uc_Schaltpunkt
         Stop
     End Sub
 
-    Private Sub nud_Position_DragLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles nud_Position.MouseMove
+    Private Sub nud_Position_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles nud_Position.MouseMove
 
     End Sub
 
@@ -317,8 +317,8 @@ Partial Class uc_Schaltpunkt
                         End If
 
                         ' Centres the labels under x 95 and x 180 after scaling.
-                        Me.lbl_Beschriftung_links.Left = CType(CType(95, Single) * Skalierung_X - Me.lbl_Beschriftung_links.Width / 2, Integer)
-                        Me.lbl_Beschriftung_rechts.Left = CType(CType(180, Single) * Skalierung_X - Me.lbl_Beschriftung_rechts.Width / 2, Integer)
+                        Me.lbl_Beschriftung_links.Left = CType(95 * Skalierung_X - Me.lbl_Beschriftung_links.Width / 2, Integer)
+                        Me.lbl_Beschriftung_rechts.Left = CType(180 * Skalierung_X - Me.lbl_Beschriftung_rechts.Width / 2, Integer)
 
                     Case enum_Art.Analogausgang
                         '###################################
@@ -414,14 +414,14 @@ Partial Class uc_Schaltpunkt
                             ' The left label is right-aligned to the offset marker and kept
                             ' between -5 and 220 scaled pixels.
                             P1 = mod_Haupt.Max_aus_Werten(Pos_Wert, -5)
-                            P1 = mod_Haupt.Min_aus_Werten(P1, CType(220 * Skalierung_X, Single))
+                            P1 = mod_Haupt.Min_aus_Werten(P1, 220 * Skalierung_X)
 
                             If tb_Hysterese.Value > 0 Then
                                 Pos_Wert = CType(pb_graphische_Darstellung.Left + CType(10 + (tb_Position.Value + tb_Hysterese.Value) * skalierung, Integer) * Skalierung_X, Integer) + 2
                                 ' The right label follows the span end, but stays inside the
                                 ' picture box and at least 21 scaled pixels from the left.
                                 P2 = mod_Haupt.Min_aus_Werten(Pos_Wert, pb_graphische_Darstellung.Right - lbl_Beschriftung_rechts.Width) - 2
-                                P2 = mod_Haupt.Max_aus_Werten(P2, CType(21 * Skalierung_X, Single))
+                                P2 = mod_Haupt.Max_aus_Werten(P2, 21 * Skalierung_X)
                             Else
                                 ' -200 puts the right label outside the visible area when there is
                                 ' no span.
@@ -447,7 +447,7 @@ Partial Class uc_Schaltpunkt
                         ' shape.
                         .Restore(gpstateAlt)
                         ' waagrechter Beschriftungsstrich
-                        .DrawString("0", schriftart, Brushes.Black, CType(2, Integer), 7)
+                        .DrawString("0", schriftart, Brushes.Black, 2, 7)
                         .DrawString(mod_Haupt.Sensor.Analogausgang_Spannung_oder_Strom.ToString, schriftart, Brushes.Black, -3, 7)
 
                         ' The bottom axis value depends on the sensor. For older sensors it
@@ -457,13 +457,13 @@ Partial Class uc_Schaltpunkt
                             Case False
                                 Select Case mod_Haupt.Sensorkonfiguration.lebender_Nullpunkt
                                     Case False
-                                        .DrawString("0", schriftart, Brushes.Black, CType(0, Integer), 51)
+                                        .DrawString("0", schriftart, Brushes.Black, 0, 51)
                                     Case True
                                         Select Case mod_Haupt.Sensor.Analogausgang_Spannung_oder_Strom
                                             Case 1
-                                                .DrawString("2", schriftart, Brushes.Black, CType(0, Integer), 51)
+                                                .DrawString("2", schriftart, Brushes.Black, 0, 51)
                                             Case 2
-                                                .DrawString("4", schriftart, Brushes.Black, CType(0, Integer), 51)
+                                                .DrawString("4", schriftart, Brushes.Black, 0, 51)
                                         End Select
                                     Case Else
 
@@ -471,9 +471,9 @@ Partial Class uc_Schaltpunkt
                             Case True
                                 Select Case mod_Haupt.Sensor.Analogausgang_Spannung_oder_Strom
                                     Case 1
-                                        .DrawString("0", schriftart, Brushes.Black, CType(0, Integer), 51)
+                                        .DrawString("0", schriftart, Brushes.Black, 0, 51)
                                     Case 2
-                                        .DrawString("4", schriftart, Brushes.Black, CType(0, Integer), 51)
+                                        .DrawString("4", schriftart, Brushes.Black, 0, 51)
                                 End Select
                             Case Else
 

@@ -130,12 +130,12 @@ Public Class OfflineTests
     Public Sub Sensorwahl_mit_gespeicherter_Nummer_ausserhalb_der_Liste()
         StartdatenLaden()
         Programmeinstellungen = New cls_Programmeinstellungen
-        cls_Programmeinstellungen.WriteIni("Sensor", "9")
+        cls_Programmeinstellungen.Einstellung_speichern("Sensor", "9")
         Dim wahl As New frm_Sensor_Wählen
         wahl.Initialisierung()
         Assert.Equal(0, wahl.lb_Sensoren.SelectedIndex)
         Assert.Equal(0, wahl.AusgewählterSensor)
-        cls_Programmeinstellungen.WriteIni("Sensor", "0")
+        cls_Programmeinstellungen.Einstellung_speichern("Sensor", "0")
         wahl.Dispose()
     End Sub
 

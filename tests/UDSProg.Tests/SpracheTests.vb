@@ -45,7 +45,7 @@ Public Class SpracheTests
         Assert.Equal(2, Programmeinstellungen.mySprache)
         Assert.Equal("Aide", f.tp_Hilfe.Text)
         Assert.True(f.tsb_Sprache_Francais.Checked)
-        Assert.Equal("2", cls_Programmeinstellungen.Einstellung_aus_Zeile_laden("Sprache"))
+        Assert.Equal("2", cls_Programmeinstellungen.Einstellung_laden("Sprache"))
         f.tsb_Sprache_Deutsch.PerformClick()
         Assert.Equal("Hilfe", f.tp_Hilfe.Text)
         Assert.False(f.tsb_Sprache_Francais.Checked)
